@@ -1,0 +1,38 @@
+Public Class uTim
+
+    Property ID As Integer
+    Property Name As String
+    Property OnTop As Boolean
+    Private ReadOnly Property OnTopToSave As Integer
+        Get
+            If Me.OnTop = True Then
+                ' True is stored as -1, the numeric value of True in Visual Basic.
+                Return -1
+            Else
+                Return 0
+            End If
+        End Get
+    End Property
+    Property ShowMe As Boolean
+    Private ReadOnly Property ShowMeToSave As Integer
+        Get
+            If Me.ShowMe = True Then
+                Return -1
+            Else
+                Return 0
+            End If
+        End Get
+    End Property
+    Property StartTime As String
+
+#Region "public Function"
+    Public Sub Save()
+        Dim sCommand As String = "update countdown set name = '{0}',ontop={1},showme ={2} where id = {3}"
+        ' Nothing becomes an empty name; single quotes are doubled so the name stays inside its
+        ' SQL string literal.
+        Dim sParamn() As String = {If(Me.Name, "").Replace("'", "''"), Me.OnTopToSave, Me.ShowMeToSave, Me.ID}
+        ERMdata.PutSQL(sCommand, sParamn)
+    End Sub
+#End Region
+
+End Class
