@@ -1,0 +1,63 @@
+Imports System.IO
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test the way the program runs: on a UI thread of its own, where the default form
+''' instances (fBalk, Trail, ...) are new, over a fresh RememberAll.dat beside the exe.
+''' </summary>
+Friend Module Program
+
+    Public ReadOnly Property Forms As Global.Galrivio.My.MyProject.MyForms
+        Get
+            Return Global.Galrivio.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public ReadOnly Property Bar As fBalk
+        Get
+            Return Forms.fBalk
+        End Get
+    End Property
+
+    ''' <summary>Runs body on a new STA thread with a fresh database, then disposes its forms.</summary>
+    Public Sub Run(ByVal body As Action)
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    File.Delete(Path.Combine(Application.StartupPath, "RememberAll.dat"))
+                                    body()
+                                Catch ex As Exception
+                                    failure = ExceptionDispatchInfo.Capture(ex)
+                                Finally
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                        f.Dispose()
+                                    Next
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the bar as My.Application does. The framework folder comes from the dotnetruntime
+    ''' stand-in, as a Yes to the install question gives it; the trial's Trail dialog is closed
+    ''' with its own button.
+    ''' </summary>
+    Public Sub StartBar()
+        If Not Directory.Exists("C:\Windows\Microsoft.NET\Framework\v3.5") Then
+            Shell(Application.StartupPath + "\dotnetruntime.exe", AppWinStyle.NormalFocus, True)
+        End If
+        AddHandler Forms.Trail.Shown, Sub() Forms.Trail.butGoOn.PerformClick()
+        Bar.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Function Db(ByVal sql As String, ByVal ParamArray arg() As String) As String
+        Return ERMdata.GetText(sql, arg)
+    End Function
+End Module
