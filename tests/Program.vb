@@ -24,6 +24,9 @@ Friend Module Program
 
     ''' <summary>Runs body on a new STA thread with a fresh database, then disposes its forms.</summary>
     Public Sub Run(ByVal body As Action)
+        ' Mono sometimes fails to set up ThreadAbortException while the runner shuts down, and
+        ' dies; setting it up here, while the runtime is whole, avoids that.
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(ThreadAbortException).TypeHandle)
         Dim failure As ExceptionDispatchInfo = Nothing
         Dim t As New Thread(Sub()
                                 Try
