@@ -65,11 +65,10 @@ Public Class Clock
     End Sub
 
     Public Sub SaveAll()
-        ' PutSQL fills the numbered placeholders. Text values go inside quoted literals, so their
-        ' single quotes are doubled. Active is always written as -1, and colours are stored as
-        ' ARGB integers.
+        ' PutSQL fills the numbered placeholders and doubles the single quotes of text values.
+        ' Active is always written as -1, and colours are stored as ARGB integers.
         Dim s As String = "update clocks set name = '{0}',timezone ='{1}',active={2},intray={3},volgorde={4},ontop={5},bcolor={6},fcolor={7},showdate={8},px={9},py={10},ondesktop={11} where id = {12}"
-        Dim dBList As New List(Of String) From {Me.cName.Replace("'", "''"), If(Me.TimeZone, "").Replace("'", "''"), -1, Me.InTrayToSave, Me.Volgorde, Me.OnTopToSave, Me.BackColor.ToArgb, Me.clockLabel.ForeColor.ToArgb, Me.ShowDateToSave, Me.Left, Me.Top, Me.OnDeskTopToSave, Me.ID}
+        Dim dBList As New List(Of String) From {Me.cName, If(Me.TimeZone, ""), -1, Me.InTrayToSave, Me.Volgorde, Me.OnTopToSave, Me.BackColor.ToArgb, Me.clockLabel.ForeColor.ToArgb, Me.ShowDateToSave, Me.Left, Me.Top, Me.OnDeskTopToSave, Me.ID}
 
         PutSQL(s, dBList.ToArray)
     End Sub

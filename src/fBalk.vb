@@ -811,6 +811,8 @@ Public Class fBalk
             Tims.RemoveAt(tTag)
             For tmr = 0 To Tims.Count - 1
                 Tims.Item(tmr).Tag = tmr
+                ' The bar slot follows the pinned timer to its new index.
+                If Tims.Item(tmr).InTray Then BalkTim = tmr
             Next
         Catch
 

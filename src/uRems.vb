@@ -224,17 +224,8 @@ Public Class uRems
                  "remdate='{5}',sound='{6}',showdate ={7}, rep={8},showalways={9} where id = {10}"
         ' The array order must match placeholders {0} to {10}; every value is converted to String
         ' here.
-        Dim aa() As String = {SqlLiteralText(rName), InTrayToSave, Volgorde, OnTopToSave, OnDeskTopToSave, _
-                                        EndDate, SqlLiteralText(Sound), ShowDateToSave, Repeat, ShowAlwaysToSave, ID}
+        Dim aa() As String = {rName, InTrayToSave, Volgorde, OnTopToSave, OnDeskTopToSave, _
+                                        EndDate, Sound, ShowDateToSave, Repeat, ShowAlwaysToSave, ID}
         ERMdata.PutSQL(sql, aa)
     End Sub
-
-    ''' <summary>
-    ''' Doubles single quotes so the text stays inside its quoted SQL literal; Nothing is returned
-    ''' unchanged.
-    ''' </summary>
-    Private Shared Function SqlLiteralText(ByVal value As String) As String
-        If value Is Nothing Then Return value
-        Return value.Replace("'", "''")
-    End Function
 End Class

@@ -28,9 +28,8 @@ Public Class uTim
 #Region "public Function"
     Public Sub Save()
         Dim sCommand As String = "update countdown set name = '{0}',ontop={1},showme ={2} where id = {3}"
-        ' Nothing becomes an empty name; single quotes are doubled so the name stays inside its
-        ' SQL string literal.
-        Dim sParamn() As String = {If(Me.Name, "").Replace("'", "''"), Me.OnTopToSave, Me.ShowMeToSave, Me.ID}
+        ' Nothing becomes an empty name; PutSQL doubles its single quotes.
+        Dim sParamn() As String = {If(Me.Name, ""), Me.OnTopToSave, Me.ShowMeToSave, Me.ID}
         ERMdata.PutSQL(sCommand, sParamn)
     End Sub
 #End Region

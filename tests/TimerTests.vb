@@ -59,13 +59,31 @@ Public Class TimerTests
     End Sub
 
     <Fact>
+    Public Sub RemovingAnotherTimerKeepsTheBarSlotOnThePinnedOne()
+        Run(Sub()
+                StartBar()
+                Bar.AddTimerToolStripMenuItem.PerformClick()
+                Bar.AddTimerToolStripMenuItem.PerformClick()
+                Dim pinned As timer = Bar.Tims(1)
+                pinned.InTrayToolStripMenuItem.PerformClick()
+                Bar.Tims(0).RemoveToolStripMenuItem.PerformClick()
+                Bar.Timer1_Click(Bar.Timer1, Nothing)
+                Assert.True(pinned.Visible)
+                Assert.False(Bar.Timer1.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MyTimersStoresAClearedShowMeAndClosesThatTimer()
         Run(Sub()
                 StartBar()
                 Bar.AddTimerToolStripMenuItem.PerformClick()
                 Bar.MyTimersToolStripMenuItem.PerformClick()
-                Forms.TimerBulk.Controls.OfType(Of uTimer).Single.ShowMeCheck.Checked = False
+                Dim row As uTimer = Forms.TimerBulk.Controls.OfType(Of uTimer).Single
+                row.cName.Text = "Tea's"
+                row.ShowMeCheck.Checked = False
                 Forms.TimerBulk.Close()
+                Assert.Equal("Tea's", Db("select name from countdown"))
                 Assert.Equal("0", Db("select showme from countdown"))
                 Assert.Empty(Bar.Tims)
             End Sub)
