@@ -160,21 +160,22 @@ Public Class fBalk
             ' Stores the choice so the next start restores it; see the BALK read in fBalk_Load.
             ERMdata.PutSQL("update parm set pval = 0 where pname='BALK'")
             Try
-                ' Each visible slot is released through its own click handler. The event argument
-                ' passed is Nothing, which those handlers do not read.
-                If clock1.Visible Then clocks_MouseDown(clock1, Nothing)
-                If clock2.Visible Then clocks_MouseDown(clock2, Nothing)
+                ' Each visible slot is released through its own click handler, from the last slot
+                ' back, since the slots after a released one shift down. The event argument passed
+                ' is Nothing, which those handlers do not read.
                 If clock3.Visible Then clocks_MouseDown(clock3, Nothing)
-                If reminder1.Visible Then reminders_MouseDown(reminder1, Nothing)
-                If reminder2.Visible Then reminders_MouseDown(reminder2, Nothing)
+                If clock2.Visible Then clocks_MouseDown(clock2, Nothing)
+                If clock1.Visible Then clocks_MouseDown(clock1, Nothing)
                 If reminder3.Visible Then reminders_MouseDown(reminder3, Nothing)
+                If reminder2.Visible Then reminders_MouseDown(reminder2, Nothing)
+                If reminder1.Visible Then reminders_MouseDown(reminder1, Nothing)
                 If Timer1.Visible Then Timer1_Click(Nothing, Nothing)
-                If Post1.Visible Then Posts_mouseDown(Post1, Nothing)
-                If Post2.Visible Then Posts_mouseDown(Post2, Nothing)
                 If Post3.Visible Then Posts_mouseDown(Post3, Nothing)
-                If sl1.Visible Then sl_MouseDown(sl1, Nothing)
-                If sl2.Visible Then sl_MouseDown(sl2, Nothing)
+                If Post2.Visible Then Posts_mouseDown(Post2, Nothing)
+                If Post1.Visible Then Posts_mouseDown(Post1, Nothing)
                 If sl3.Visible Then sl_MouseDown(sl3, Nothing)
+                If sl2.Visible Then sl_MouseDown(sl2, Nothing)
+                If sl1.Visible Then sl_MouseDown(sl1, Nothing)
             Catch
 
             End Try

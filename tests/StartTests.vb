@@ -35,4 +35,19 @@ Public Class StartTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub HidingTheBarFloatsEveryPinnedItemAndIsStored()
+        Run(Sub()
+                StartBar()
+                Bar.AddNoteToolStripMenuItem.PerformClick()
+                Bar.AddNoteToolStripMenuItem.PerformClick()
+                Bar.Posts(0).InTrayToolStripMenuItem.PerformClick()
+                Bar.Posts(1).InTrayToolStripMenuItem.PerformClick()
+                Bar.ShowTimebarToolStripMenuItem.PerformClick()
+                Assert.False(Bar.Visible)
+                Assert.All(Bar.Posts, Sub(p) Assert.True(p.Visible AndAlso Not p.InTray))
+                Assert.Equal("0", Db(ERMdata.SQL.GetBalk))
+            End Sub)
+    End Sub
+
 End Class
