@@ -550,7 +550,7 @@ Public Class fBalk
                             BalkRems.RemoveAt(iTag)
                         End If
                         Rems(rk).Close()
-                        Rems.RemoveAt(rk)
+                        RemoveRem(rk)
                     End If
                 Catch
                 End Try
@@ -593,7 +593,7 @@ Public Class fBalk
 
             If ShowIt Then
                 newRem = New Reminder
-                newRem.Tag = iRem
+                newRem.Tag = Rems.Count
                 Rems.Add(newRem)
                 newRem.LoadRem(REmDr)
                 iRem += 1
