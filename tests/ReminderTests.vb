@@ -52,6 +52,20 @@ Public Class ReminderTests
     End Sub
 
     <Fact>
+    Public Sub AReminderAddedByTheReloadPinsItself()
+        Run(Sub()
+                StartBar()
+                Bar.AddReminderToolStripMenuItem.PerformClick()
+                ERMdata.PutSQL(ERMdata.SQL.AddRem, "Due")
+                Bar.LoadRems()
+                Dim due As Reminder = Bar.Rems(1)
+                due.InTrayToolStripMenuItem.PerformClick()
+                Assert.Equal("Due", Bar.reminder1.Tag)
+                Assert.True(Bar.Rems(0).Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MyRemindersStoresANameAndTheWindowFollows()
         Run(Sub()
                 StartBar()
