@@ -20,10 +20,11 @@ Public Class uShopItem
         slitem.Text = ItemT
         MyListIndex = mLIndex
         MyID = mId
-        ' A MyID of -1 marks a new item and inserts its row.
+        ' A MyID of -1 marks a new item: its row is inserted and MyID takes the new id.
         If MyID = -1 Then
             ' Doubling quotes keeps text such as it's inside the SQL literal as it''s.
             ERMdata.PutSQL("insert into shopitems(slid,itemtext,aantal) values({0},'{1}',{2})", ParentID, Replace(ItemT, "'", "''"), Aantal)
+            MyID = ERMdata.GetNum("select max(id) from shopitems")
         End If
 
     End Sub
