@@ -302,13 +302,13 @@ Public Class fBalk
             ' slots.
             If BalkClocks.IndexOf(clTag) > -1 Then Exit Sub
             ' When all three slots are taken, the item in slot 3 gives up its place. Its window is
-            ' set 30 pixels above the bar near clock3, and its Volgorde is set to 0. For example,
-            ' with BalkClocks [5,2,7], adding 9 leaves [5,2,9] and floats clock 7.
+            ' set 30 pixels above the bar near clock3, and its Volgorde is set to 4, off the bar. For
+            ' example, with BalkClocks [5,2,7], adding 9 leaves [5,2,9] and floats clock 7.
             If BalkClocks.Count = 3 Then
                 Clocks(BalkClocks(2)).InTray = False
                 Clocks(BalkClocks(2)).Top = Me.Top - Clocks(BalkClocks(2)).Height - 30
                 Clocks(BalkClocks(2)).Left = clock3.Left + 30
-                Clocks(BalkClocks(2)).Volgorde = 0
+                Clocks(BalkClocks(2)).Volgorde = 4
                 BalkClocks.RemoveAt(2)
             End If
             ' The new item takes the first free slot. Its Volgorde records that slot as 1 to 3.
@@ -490,7 +490,7 @@ Public Class fBalk
                 Rems(BalkRems(2)).InTray = False
                 Rems(BalkRems(2)).Top = Me.Top - Rems(BalkRems(2)).Height - 30
                 Rems(BalkRems(2)).Left = reminder3.Left + 30
-                Rems(BalkRems(2)).Volgorde = 0
+                Rems(BalkRems(2)).Volgorde = 4
                 BalkRems.RemoveAt(2)
             End If
             rerm = BalkRems.Count + 1
@@ -931,7 +931,7 @@ Public Class fBalk
             Posts(BalkPosts(2)).InTray = False
             Posts(BalkPosts(2)).Top = Me.Top - Posts(BalkPosts(2)).Height - 30
             Posts(BalkPosts(2)).Left = Post3.Left + 30
-            Posts(BalkPosts(2)).Volgorde = 0
+            Posts(BalkPosts(2)).Volgorde = 4
             BalkPosts.RemoveAt(2)
         End If
         pst = BalkPosts.Count + 1
@@ -1123,7 +1123,7 @@ Public Class fBalk
                 ShopL(BalkShopL(2)).InTray = False
                 ShopL(BalkShopL(2)).Top = Me.Top - ShopL(BalkShopL(2)).Height - 30
                 ShopL(BalkShopL(2)).Left = sl3.Left + 30
-                ShopL(BalkShopL(2)).Volgorde = 0
+                ShopL(BalkShopL(2)).Volgorde = 4
                 BalkShopL.RemoveAt(2)
             End If
             sfsl = BalkShopL.Count + 1

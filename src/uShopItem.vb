@@ -22,8 +22,7 @@ Public Class uShopItem
         MyID = mId
         ' A MyID of -1 marks a new item: its row is inserted and MyID takes the new id.
         If MyID = -1 Then
-            ' Doubling quotes keeps text such as it's inside the SQL literal as it''s.
-            ERMdata.PutSQL("insert into shopitems(slid,itemtext,aantal) values({0},'{1}',{2})", ParentID, Replace(ItemT, "'", "''"), Aantal)
+            ERMdata.PutSQL("insert into shopitems(slid,itemtext,aantal) values({0},'{1}',{2})", ParentID, ItemT, Aantal)
             MyID = ERMdata.GetNum("select max(id) from shopitems")
         End If
 
@@ -34,7 +33,7 @@ Public Class uShopItem
 
     Public Sub Save()
         ERMdata.PutSQL("update shopitems set itemtext ='{0}',aantal={1} where id ={2}", _
-                       Replace(slitem.Text, "'", "''"), slAantal.Value, MyID)
+                       slitem.Text, slAantal.Value, MyID)
     End Sub
 
     Private Sub DelBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelBut.Click

@@ -90,4 +90,22 @@ Public Class PostTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RemovingANoteAfterAFourthWasPinnedKeepsTheBarSlotsRight()
+        Run(Sub()
+                StartBar()
+                For i As Integer = 0 To 4
+                    Bar.AddNoteToolStripMenuItem.PerformClick()
+                Next
+                For i As Integer = 1 To 4
+                    Bar.Posts(i).InTrayToolStripMenuItem.PerformClick()
+                Next
+                Bar.Posts(0).RemoveToolStripMenuItem.PerformClick()
+                Dim last As Post = Bar.Posts(3)
+                Bar.Posts_mouseDown(Bar.Post3, Nothing)
+                Assert.True(last.Visible)
+                Assert.False(last.InTray)
+            End Sub)
+    End Sub
+
 End Class

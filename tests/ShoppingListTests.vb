@@ -16,10 +16,10 @@ Public Class ShoppingListTests
                 list.AddBut.PerformClick()
                 list.AddBut.PerformClick()
                 list.Items(0).slitem.Text = "Milk" : list.Items(0).slAantal.Value = 2
-                list.Items(1).slitem.Text = "Eggs" : list.Items(1).slAantal.Value = 12
+                list.Items(1).slitem.Text = "Jo's eggs" : list.Items(1).slAantal.Value = 12
                 list.Save()
                 Assert.Equal("2", Db("select aantal from shopitems where itemtext = '{0}' and slid = {1}", "Milk", CStr(list.ID)))
-                Assert.Equal("12", Db("select aantal from shopitems where itemtext = '{0}' and slid = {1}", "Eggs", CStr(list.ID)))
+                Assert.Equal("12", Db("select aantal from shopitems where itemtext = '{0}' and slid = {1}", "Jo's eggs", CStr(list.ID)))
             End Sub)
     End Sub
 
