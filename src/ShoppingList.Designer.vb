@@ -51,6 +51,7 @@ Partial Class ShoppingList
         '
         Me.ItemPanel.AutoScroll = True
         Me.ItemPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ItemPanel.ContextMenuStrip = Me.ShopLContext
         Me.ItemPanel.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
         Me.ItemPanel.Location = New System.Drawing.Point(0, 20)
         Me.ItemPanel.Name = "ItemPanel"

@@ -176,7 +176,6 @@ Partial Class timer
         Me.Controls.Add(Me.nMinutes)
         Me.Controls.Add(Me.nHours)
         Me.Controls.Add(Me.lCountDown)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "timer"

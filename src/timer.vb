@@ -183,7 +183,7 @@ Public Class timer
                 Me.OnTop = False
                 Me.SendToBack()
             Else
-                Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedToolWindow
+                Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
             End If
         End Set
     End Property
