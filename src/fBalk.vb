@@ -544,11 +544,11 @@ Public Class fBalk
             Else
                 Try
                     ' Without refresh, a loaded reminder that is not ShowAlways and is more than
-                    ' 10 minutes away is taken off the bar and closed.
+                    ' 10 minutes away is taken off the bar, through its slot's click, and closed.
                     If Rems(rk).ShowAlways = False AndAlso DateDiff(DateInterval.Minute, Now, Rems(rk).EndDate) > 10 Then
                         iTag = BalkRems.IndexOf(rk)
                         If (iTag <> -1) Then
-                            BalkRems.RemoveAt(iTag)
+                            reminders_MouseDown(Choose(iTag + 1, reminder1, reminder2, reminder3), Nothing)
                         End If
                         Rems(rk).Close()
                         RemoveRem(rk)

@@ -66,6 +66,24 @@ Public Class ReminderTests
     End Sub
 
     <Fact>
+    Public Sub AReminderTheReloadClosesGivesUpItsBarSlot()
+        Run(Sub()
+                StartBar()
+                Bar.AddReminderToolStripMenuItem.PerformClick()
+                Bar.AddReminderToolStripMenuItem.PerformClick()
+                Dim later As Reminder = Bar.Rems(0), soon As Reminder = Bar.Rems(1)
+                soon.rName = "Soon"
+                later.InTrayToolStripMenuItem.PerformClick()
+                soon.InTrayToolStripMenuItem.PerformClick()
+                later.EndDate = Now.AddDays(1)
+                Bar.LoadRems()
+                Assert.Equal("Soon", Bar.reminder1.Tag)
+                Assert.False(Bar.reminder2.Visible)
+                Assert.Equal(1, soon.Volgorde)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MyRemindersStoresANameAndTheWindowFollows()
         Run(Sub()
                 StartBar()
