@@ -25,18 +25,8 @@ Public Class Post
             My.Computer.Audio.Play(Me.Sound)
         Catch
         End Try
-        Select Case Me.Repeat
-            Case 1
-                Me.EndDate = Me.EndDate.AddDays(1)
-            Case 2
-                Me.EndDate = Me.EndDate.AddDays(7)
-            Case 3
-                Me.EndDate = Me.EndDate.AddMonths(1)
-            Case 4
-                Me.EndDate = Me.EndDate.AddYears(1)
-            Case Else
-                Exit Sub
-        End Select
+        If Me.Repeat < 1 OrElse Me.Repeat > 4 Then Exit Sub
+        Me.EndDate = Reminder.NextDate(Me.EndDate, Me.Repeat)
         PutSQL(ERMdata.SQL.RepeatPost, Me.EndDate, Me.ID)
     End Sub
 

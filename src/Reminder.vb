@@ -58,19 +58,27 @@ Public Class Reminder
         ' The next date is the first one after now, so a missed alarm rings once. Setting EndDate
         ' arms the alarm again.
         Do
-            Select Case Me.Repeat
-                Case 1
-                    Me.EndDate = Me.EndDate.AddDays(1)
-                Case 2
-                    Me.EndDate = Me.EndDate.AddDays(7)
-                Case 3
-                    Me.EndDate = Me.EndDate.AddMonths(1)
-                Case Else
-                    Me.EndDate = Me.EndDate.AddYears(1)
-            End Select
+            Me.EndDate = NextDate(Me.EndDate, Me.Repeat)
         Loop While Me.EndDate <= Now
         PutSQL(ERMdata.SQL.RepeatRem, CStr(Me.EndDate), CStr(Me.ID))
     End Sub
+
+    ''' <summary>
+    ''' The date one repeat period after d: 1 a day, 2 a week, 3 a month, any other code a year.
+    ''' Notes use it too.
+    ''' </summary>
+    Friend Shared Function NextDate(ByVal d As Date, ByVal rep As Integer) As Date
+        Select Case rep
+            Case 1
+                Return d.AddDays(1)
+            Case 2
+                Return d.AddDays(7)
+            Case 3
+                Return d.AddMonths(1)
+            Case Else
+                Return d.AddYears(1)
+        End Select
+    End Function
 
     Public Sub SaveAll()
         ' Colours are stored as ARGB integers.

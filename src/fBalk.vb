@@ -529,7 +529,6 @@ Public Class fBalk
     '=======================================================================================================================
         Dim ShowIt As Boolean
         Dim dsRems As DataSet
-        Dim iRem As Integer
         Dim RemDate As Date
         Dim iTag As Integer
         Dim REmDr As DataRow
@@ -537,7 +536,6 @@ Public Class fBalk
         Dim newRem As Reminder
         Try
         dsRems = ERMdata.GetDs("select * from reminders order by volgorde", "")
-        iRem = 0
         For rk = 0 To Rems.Count - 1
             If refresh Then
                 Rems(rk).Close()
@@ -597,7 +595,6 @@ Public Class fBalk
                 newRem.Tag = Rems.Count
                 Rems.Add(newRem)
                 newRem.LoadRem(REmDr)
-                iRem += 1
                 End If
         Next
         Catch
