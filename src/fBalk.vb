@@ -278,9 +278,9 @@ Public Class fBalk
             Clocks.RemoveAt(clTag)
             For tcl = 0 To Clocks.Count - 1
                 Clocks.Item(tcl).Tag = tcl
-                ' A Volgorde below 4 is read as a bar slot number. The bar entry for slot Volgorde
+                ' A Volgorde of 1 to 3 is read as a bar slot number. The bar entry for slot Volgorde
                 ' - 1 is rewritten so it points at the item's new index, not its old one.
-                If Clocks.Item(tcl).Volgorde < 4 Then
+                If Clocks.Item(tcl).Volgorde >= 1 And Clocks.Item(tcl).Volgorde <= 3 Then
                     BalkClocks(Clocks.Item(tcl).Volgorde - 1) = tcl
                 End If
             Next

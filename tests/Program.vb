@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
 
@@ -58,6 +59,23 @@ Friend Module Program
         AddHandler Forms.Trail.Shown, Sub() Forms.Trail.butGoOn.PerformClick()
         Bar.Show()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises a control's own event through its On... method, as a mouse or key would.</summary>
+    Public Sub Raise(ByVal target As Object, ByVal onEvent As String, ByVal e As EventArgs)
+        target.GetType.GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>Closes the next message box this thread shows, as its OK button would.</summary>
+    Public Sub AnswerNextMessageBox()
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "MessageBoxForm")
+                               If box Is Nothing Then Exit Sub
+                               t.Dispose()
+                               box.DialogResult = DialogResult.OK
+                           End Sub
+        t.Start()
     End Sub
 
     Public Function Db(ByVal sql As String, ByVal ParamArray arg() As String) As String

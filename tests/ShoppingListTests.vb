@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class ShoppingListTests
 
     ''' <summary>Adds a list through the bar's menu and returns its window.</summary>
@@ -63,7 +61,7 @@ Public Class ShoppingListTests
                 Assert.Equal("Shoppinglist", Bar.sl1.Text)
                 Assert.Equal(1, list.Volgorde)
                 ' A click on the slot raises its MouseDown, which the bar handles.
-                GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Bar.sl1, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                Raise(Bar.sl1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                 Assert.True(list.Visible)
                 Assert.False(list.InTray)
                 Assert.False(Bar.sl1.Visible)

@@ -36,7 +36,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub HidingTheBarFloatsEveryPinnedItemAndIsStored()
+    Public Sub HidingTheBarFloatsEveryPinnedItemAndIsStoredAsIsShowingIt()
         Run(Sub()
                 StartBar()
                 Bar.AddNoteToolStripMenuItem.PerformClick()
@@ -47,6 +47,56 @@ Public Class StartTests
                 Assert.False(Bar.Visible)
                 Assert.All(Bar.Posts, Sub(p) Assert.True(p.Visible AndAlso Not p.InTray))
                 Assert.Equal("0", Db(ERMdata.SQL.GetBalk))
+                Bar.ShowTimebarToolStripMenuItem.PerformClick()
+                Assert.True(Bar.Visible)
+                Assert.Equal("-1", Db(ERMdata.SQL.GetBalk))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ActivateRefusesAWrongCode()
+        Run(Sub()
+                StartBar()
+                AddHandler Forms.Activation.Shown, Sub()
+                                                       Forms.Activation.Part1.Text = "abc123"
+                                                       AnswerNextMessageBox()
+                                                       Forms.Activation.okBut.PerformClick()
+                                                       Forms.Activation.cancelBut.PerformClick()
+                                                   End Sub
+                Bar.ActivateToolStripMenuItem.PerformClick()
+                Assert.Equal("detintebra", Db(ERMdata.SQL.GetAct))
+                Assert.True(Bar.ActivateToolStripMenuItem.Available)
+                Assert.True(Bar.BuyNowToolStripMenuItem.Available)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TrialDaysCountDownFromTheFirstUse()
+        Run(Sub()
+                ERMdata.Params.SetTrailStart()
+                ERMdata.PutSQL(ERMdata.SQL.SetFirstUse, ERMdata.Encryption.Encrypt(Now.Date.AddDays(-5).ToShortDateString))
+                Dim shown As String = Nothing
+                AddHandler Forms.Trail.Shown, Sub() shown = Forms.Trail.lTrail.Text
+                StartBar()
+                Assert.Equal("Your trail version ends in 10 days.", shown)
+                ' Past the trial the start opens Activation, which ends the process, so only the count is checked.
+                ERMdata.PutSQL(ERMdata.SQL.SetFirstUse, ERMdata.Encryption.Encrypt(Now.Date.AddDays(-20).ToShortDateString))
+                Assert.Equal(-5, ERMdata.Params.GetDaysLeft)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitStoresWhatOnlyTheOpenWindowsHold()
+        Run(Sub()
+                StartBar()
+                Dim c As Clock = Bar.Clocks(0)
+                c.ToolStripName.Text = "Home's"
+                Raise(c.ToolStripName, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                Bar.AddNoteToolStripMenuItem.PerformClick()
+                Bar.Posts(0).tMemo.Text = "milk"
+                Bar.ExitToolStripMenuItem.PerformClick()
+                Assert.Equal("Home's", Db("select name from clocks where id = {0}", CStr(c.ID)))
+                Assert.Equal("milk", Db("select mem from posts"))
             End Sub)
     End Sub
 
