@@ -5,6 +5,7 @@ Public Class Activation
     Private Sub Activation_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' End stops the whole application immediately, not only this dialog.
         If ActivateOnEnd Then
+            fBalk.MainSysTray.Visible = False
             End
         End If
     End Sub

@@ -48,6 +48,7 @@ Partial Class Post
         Me.tName.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.tName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tName.ContextMenuStrip = Me.PostContext
+        Me.tName.ContextMenu = Nothing
         Me.tName.Dock = System.Windows.Forms.DockStyle.Top
         Me.tName.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.tName.Location = New System.Drawing.Point(0, 0)

@@ -16,7 +16,7 @@ Public Class Post
     Private ReadOnly NoDate As New Date(2000, 1, 1)
 
     Public Sub pTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles pTimer.Tick
-        ' The reminder goes off once when EndDate is reached. A repeat moves EndDate on, which
+        ' The reminder goes off once when EndDate is reached. A repeat moves EndDate past now, which
         ' arms it again.
         If Me.EndDate = NoDate OrElse _rung OrElse Now < Me.EndDate Then Exit Sub
         _rung = True

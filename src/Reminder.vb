@@ -55,29 +55,29 @@ Public Class Reminder
         Catch
         End Try
         If Me.Repeat = 0 Then Exit Sub
-        ' The next date is the first one after now, so a missed alarm rings once. Setting EndDate
-        ' arms the alarm again.
-        Do
-            Me.EndDate = NextDate(Me.EndDate, Me.Repeat)
-        Loop While Me.EndDate <= Now
+        ' Setting EndDate arms the alarm again.
+        Me.EndDate = NextDate(Me.EndDate, Me.Repeat)
         PutSQL(ERMdata.SQL.RepeatRem, CStr(Me.EndDate), CStr(Me.ID))
     End Sub
 
     ''' <summary>
-    ''' The date one repeat period after d: 1 a day, 2 a week, 3 a month, any other code a year.
-    ''' Notes use it too.
+    ''' The first date after now that is whole repeat periods after d, so a missed alarm rings
+    ''' once: 1 a day, 2 a week, 3 a month, any other code a year. Notes use it too.
     ''' </summary>
     Friend Shared Function NextDate(ByVal d As Date, ByVal rep As Integer) As Date
-        Select Case rep
-            Case 1
-                Return d.AddDays(1)
-            Case 2
-                Return d.AddDays(7)
-            Case 3
-                Return d.AddMonths(1)
-            Case Else
-                Return d.AddYears(1)
-        End Select
+        Do
+            Select Case rep
+                Case 1
+                    d = d.AddDays(1)
+                Case 2
+                    d = d.AddDays(7)
+                Case 3
+                    d = d.AddMonths(1)
+                Case Else
+                    d = d.AddYears(1)
+            End Select
+        Loop While d <= Now
+        Return d
     End Function
 
     Public Sub SaveAll()
@@ -364,7 +364,7 @@ Public Class Reminder
         End If
     End Sub
 
-    Private Sub ToolStripName_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripName.KeyUp
+    Private Sub ToolStripName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripName.KeyDown
         ' The new name is committed only when Enter is pressed.
         If e.KeyCode = Keys.Enter Then
             Me.rName = Me.ToolStripName.Text

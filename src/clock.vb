@@ -325,7 +325,7 @@ Public Class Clock
         End If
     End Sub
 
-    Private Sub ToolStripName_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripName.KeyUp
+    Private Sub ToolStripName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripName.KeyDown
         ' The new name is committed only when Enter is pressed.
         If e.KeyCode = Keys.Enter Then
             Me.cName = Me.ToolStripName.Text

@@ -35,7 +35,8 @@ Public Class fBalk
             SaveAllShopL()
         Catch
         End Try
-
+        ' The tray icon is hidden so the process can end.
+        MainSysTray.Visible = False
     End Sub
     '=======================================================================================================================
     Public Function DefaultSound() As String
@@ -66,6 +67,7 @@ Public Class fBalk
         Try
             ' CheckFrameWork returns 1 only when the user declines the install.
             If CheckFrameWork() = 1 Then
+                MainSysTray.Visible = False
                 End
             End If
             Dim Use As Integer
@@ -100,6 +102,7 @@ Public Class fBalk
             End If
             If Use = 4 Then
                 MsgBox("Your copy seems to be illigal, please notify Soft @ Cylevio if you have a activationcode.", MsgBoxStyle.Exclamation)
+                MainSysTray.Visible = False
                 End
             End If
 
@@ -156,7 +159,6 @@ Public Class fBalk
     Private Sub ShowTimebarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowTimebarToolStripMenuItem.Click
         '=======================================================================================================================
         If ShowTimebarToolStripMenuItem.Checked Then
-            ShowTimebarToolStripMenuItem.Checked = False
             ' Stores the choice so the next start restores it; see the BALK read in fBalk_Load.
             ERMdata.PutSQL("update parm set pval = 0 where pname='BALK'")
             Try
@@ -179,7 +181,8 @@ Public Class fBalk
             Catch
 
             End Try
-
+            ' Cleared only after the releases: a tick before that would hide the bar and its slots.
+            ShowTimebarToolStripMenuItem.Checked = False
             Me.Visible = False
         Else
             ShowTimebarToolStripMenuItem.Checked = True

@@ -53,6 +53,10 @@ Public Class PostTests
                 p.pTimer_Tick(Nothing, Nothing)
                 Assert.Equal(past.AddDays(7), p.EndDate)
                 Assert.Equal(past.AddDays(7), CDate(Db("select remdate from posts where id = {0}", p.ID)))
+                ' A note missed for several periods moves past now in one tick.
+                p.EndDate = past.AddDays(-21)
+                p.pTimer_Tick(Nothing, Nothing)
+                Assert.Equal(past.AddDays(7), p.EndDate)
             End Sub)
     End Sub
 

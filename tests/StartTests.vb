@@ -39,12 +39,18 @@ Public Class StartTests
     Public Sub HidingTheBarFloatsEveryPinnedItemAndIsStoredAsIsShowingIt()
         Run(Sub()
                 StartBar()
+                Bar.AddClockToolStripMenuItem.PerformClick()
                 Bar.AddNoteToolStripMenuItem.PerformClick()
                 Bar.AddNoteToolStripMenuItem.PerformClick()
+                For Each c As Clock In Bar.Clocks
+                    c.TimeZoneCombo.Text = CStr(c.TimeZoneCombo.Items(0))
+                    c.InTrayToolStripMenuItem.PerformClick()
+                Next
                 Bar.Posts(0).InTrayToolStripMenuItem.PerformClick()
                 Bar.Posts(1).InTrayToolStripMenuItem.PerformClick()
                 Bar.ShowTimebarToolStripMenuItem.PerformClick()
                 Assert.False(Bar.Visible)
+                Assert.All(Bar.Clocks, Sub(c) Assert.True(c.Visible AndAlso Not c.InTray))
                 Assert.All(Bar.Posts, Sub(p) Assert.True(p.Visible AndAlso Not p.InTray))
                 Assert.Equal("0", Db(ERMdata.SQL.GetBalk))
                 Bar.ShowTimebarToolStripMenuItem.PerformClick()
@@ -91,10 +97,12 @@ Public Class StartTests
                 StartBar()
                 Dim c As Clock = Bar.Clocks(0)
                 c.ToolStripName.Text = "Home's"
-                Raise(c.ToolStripName, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                Raise(c.ToolStripName, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                 Bar.AddNoteToolStripMenuItem.PerformClick()
                 Bar.Posts(0).tMemo.Text = "milk"
+                Dim tray As NotifyIcon = Bar.MainSysTray
                 Bar.ExitToolStripMenuItem.PerformClick()
+                Assert.False(tray.Visible)
                 Assert.Equal("Home's", Db("select name from clocks where id = {0}", CStr(c.ID)))
                 Assert.Equal("milk", Db("select mem from posts"))
             End Sub)
