@@ -8,6 +8,7 @@ Public Class ERMdata
 
     Public Shared Function GetNum(ByVal sql As String, ByVal ParamArray arg() As String) As Integer
         Dim i As Integer
+        Dim db As OleDbConnection = Nothing
         Try
             'Format the sql string
             If arg.Length <> 0 Then
@@ -17,7 +18,7 @@ Public Class ERMdata
                 sql = String.Format(sql, arg)
             End If
 
-            Dim db As OleDbConnection = GetDB()
+            db = GetDB()
             Dim cmd As New OleDbCommand(sql, db)
             Dim o As Object = cmd.ExecuteScalar
             If IsDBNull(o) Then
@@ -27,6 +28,10 @@ Public Class ERMdata
             db = Nothing
             Return o
         Catch ex As Exception
+            ' A failed read gives -1, as an empty one does.
+            Return -1
+        Finally
+            If db IsNot Nothing Then db.Close()
         End Try
     End Function
 
@@ -58,6 +63,7 @@ Public Class ERMdata
 
     Public Shared Function GetDs(ByVal sql As String, ByVal ParamArray arg() As String) As DataSet
         Dim i As Integer
+        Dim db As OleDbConnection = Nothing
         Try
 
             If arg.Length <> 0 Then
@@ -67,7 +73,7 @@ Public Class ERMdata
                 sql = String.Format(sql, arg)
             End If
 
-            Dim db As OleDbConnection = GetDB()
+            db = GetDB()
             Dim da As New OleDbDataAdapter(sql, db)
             Dim ds As New DataSet
             da.Fill(ds)
@@ -78,11 +84,14 @@ Public Class ERMdata
 
         Catch ex As Exception
             Return Nothing
+        Finally
+            If db IsNot Nothing Then db.Close()
         End Try
     End Function
 
     Public Shared Function PutSQL(ByVal sql As String, ByVal ParamArray arg() As String) As Integer
         Dim i As Integer
+        Dim db As OleDbConnection = Nothing
         Try
 
             If arg.Length <> 0 Then
@@ -92,13 +101,17 @@ Public Class ERMdata
                 sql = String.Format(sql, arg)
             End If
 
-            Dim db As OleDbConnection = GetDB()
+            db = GetDB()
             Dim cmd As New OleDbCommand(sql, db)
             Dim res As String = cmd.ExecuteNonQuery
             db.Close()
             db = Nothing
+            Return res
         Catch ex As Exception
-
+            ' The rows changed on success, -1 when the write failed.
+            Return -1
+        Finally
+            If db IsNot Nothing Then db.Close()
         End Try
     End Function
 

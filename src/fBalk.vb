@@ -539,7 +539,8 @@ Public Class fBalk
         Dim newRem As Reminder
         Try
         dsRems = ERMdata.GetDs("select * from reminders order by volgorde", "")
-        For rk = 0 To Rems.Count - 1
+        ' From the last back, so a removal leaves the indices still to visit in place.
+        For rk = Rems.Count - 1 To 0 Step -1
             If refresh Then
                 Rems(rk).Close()
             Else
@@ -617,7 +618,7 @@ Public Class fBalk
             Rems.RemoveAt(rTag)
             For trm = 0 To Rems.Count - 1
                 Rems(trm).Tag = trm
-                If Rems(trm).Volgorde < 4 Then
+                If Rems(trm).Volgorde >= 1 And Rems(trm).Volgorde <= 3 Then
                     BalkRems(Rems(trm).Volgorde - 1) = trm
                 End If
             Next
@@ -973,7 +974,7 @@ Public Class fBalk
             Posts.RemoveAt(pTag)
             For ip = 0 To Posts.Count - 1
                 Posts(ip).Tag = ip
-                If Posts(ip).Volgorde < 4 Then
+                If Posts(ip).Volgorde >= 1 And Posts(ip).Volgorde <= 3 Then
                 BalkPosts(Posts(ip).Volgorde - 1) = ip
                 End If
         Next
@@ -1165,7 +1166,7 @@ Public Class fBalk
             ShopL.RemoveAt(sTag)
             For ib = 0 To ShopL.Count - 1
                 ShopL(ib).Tag = ib
-                If ShopL(ib).Volgorde < 4 Then
+                If ShopL(ib).Volgorde >= 1 And ShopL(ib).Volgorde <= 3 Then
                 BalkShopL(ShopL(ib).Volgorde - 1) = ib
                 End If
             Next

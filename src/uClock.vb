@@ -37,8 +37,7 @@ Public Class uClock
 
     Private Sub onDeskTopCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles onDeskTopCheck.CheckedChanged
         fBalk.Clocks(id).OndeskTop = Me.onDeskTopCheck.Checked
-        ' Runs on any change, so unchecking also clears on-top; loading a pinned clock in Init
-        ' therefore stores OnTop as False.
-        OnTopCheck.Checked = False
+        ' Pinning clears on-top, as the clock's own OndeskTop does; unchecking leaves it.
+        If Me.onDeskTopCheck.Checked Then OnTopCheck.Checked = False
     End Sub
 End Class

@@ -69,17 +69,24 @@ Public Class ReminderTests
     Public Sub AReminderTheReloadClosesGivesUpItsBarSlot()
         Run(Sub()
                 StartBar()
-                Bar.AddReminderToolStripMenuItem.PerformClick()
-                Bar.AddReminderToolStripMenuItem.PerformClick()
-                Dim later As Reminder = Bar.Rems(0), soon As Reminder = Bar.Rems(1)
+                For i As Integer = 0 To 2
+                    Bar.AddReminderToolStripMenuItem.PerformClick()
+                Next
+                Dim later As Reminder = Bar.Rems(0), later2 As Reminder = Bar.Rems(1), soon As Reminder = Bar.Rems(2)
                 soon.rName = "Soon"
                 later.InTrayToolStripMenuItem.PerformClick()
                 soon.InTrayToolStripMenuItem.PerformClick()
-                later.EndDate = Now.AddDays(1)
+                For Each r As Reminder In {later, later2}
+                    r.EndDate = Now.AddDays(1)
+                    r.SaveAll()
+                Next
                 Bar.LoadRems()
                 Assert.Equal("Soon", Bar.reminder1.Tag)
                 Assert.False(Bar.reminder2.Visible)
                 Assert.Equal(1, soon.Volgorde)
+                ' Both later reminders are closed, and the one left is at index 0.
+                Assert.Equal({soon}, Bar.Rems)
+                Assert.Equal(0, soon.Tag)
             End Sub)
     End Sub
 

@@ -9,6 +9,9 @@ Public Class StartTests
                 Dim ds As DataSet = ERMdata.GetDs("select * from clocks where name = '{0}'", "Bob's")
                 Assert.Equal("UTC", ds.Tables(0).Rows(0)("timezone"))
                 Assert.Equal(-1, ERMdata.GetNum("select max(id) from shopitems"))
+                ' A write tells the rows it changed, and -1 when it fails.
+                Assert.Equal(1, ERMdata.PutSQL("update clocks set name = '{0}' where id = {1}", "Bob", CStr(id)))
+                Assert.Equal(-1, ERMdata.PutSQL("insert into clocks (id, name) values({0},'{1}')", CStr(id), "Bob"))
             End Sub)
     End Sub
 
@@ -56,6 +59,28 @@ Public Class StartTests
                 Bar.ShowTimebarToolStripMenuItem.PerformClick()
                 Assert.True(Bar.Visible)
                 Assert.Equal("-1", Db(ERMdata.SQL.GetBalk))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemovingAnItemKeepsTheTagsOfItemsStoredOffTheBarWithVolgorde0()
+        Run(Sub()
+                ' Rows that an item pushed off a full bar left behind with volgorde 0.
+                For Each table As String In {"reminders", "posts", "shoppinglist"}
+                    For Each name As String In {"A", "B", "C"}
+                        ERMdata.PutSQL("insert into " & table & " (name, volgorde) values('{0}',{1})", name, If(name = "C", "4", "0"))
+                    Next
+                Next
+                StartBar()
+                Bar.Rems(0).RemoveToolStripMenuItem.PerformClick()
+                Bar.Rems(1).InTrayToolStripMenuItem.PerformClick()
+                Assert.Equal("C", Bar.reminder1.Tag)
+                Bar.Posts(0).RemoveToolStripMenuItem.PerformClick()
+                Bar.Posts(1).InTrayToolStripMenuItem.PerformClick()
+                Assert.Equal("C", Bar.Post1.Tag)
+                Bar.ShopL(0).RemoveToolStripMenuItem.PerformClick()
+                Bar.ShopL(1).InTrayToolStripMenuItem.PerformClick()
+                Assert.Equal("C", Bar.sl1.Tag)
             End Sub)
     End Sub
 
