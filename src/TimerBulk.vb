@@ -12,7 +12,7 @@ Public Class TimerBulk
     Private Sub TimerBulk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The open timers are stored first, so the list reads their current values.
-            fBalk.SaveGalriViors()
+            fBalk.SaveAllTimers()
             tims = New List(Of uTim)
             For Each dr As DataRow In ERMdata.GetDs(ERMdata.SQL.GetTimsForList).Tables(0).Rows
                 tims.Add(New uTim With {.ID = dr("id"), .Name = dr("name").ToString, .OnTop = (dr("ontop") = -1), .ShowMe = (dr("showme") = -1), .StartTime = dr("starttime").ToString})

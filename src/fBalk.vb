@@ -30,7 +30,7 @@ Public Class fBalk
             ' form still closes.
             SaveAllClocks()
             SaveAllRems()
-            SaveGalriViors()
+            SaveAllTimers()
             SaveAllPosts()
             SaveAllShopL()
         Catch
@@ -872,7 +872,7 @@ Public Class fBalk
         Timerbut.PointToScreen(mp)
         TimerMenu.Show(Timerbut, mp)
     End Sub
-    Public Sub SaveGalriViors()
+    Public Sub SaveAllTimers()
         '=======================================================================================================================
         For tm = 0 To Tims.Count - 1
             Tims(tm).SaveAll()
