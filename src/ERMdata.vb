@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 
 Public Class ERMdata
 
-    Private Const ConnenctionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\RememberAll.dat;Persist Security Info=True"
+    Private Const ConnectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\RememberAll.dat;Persist Security Info=True"
 
 #Region "basic functions"
 
@@ -121,7 +121,7 @@ Public Class ERMdata
 #Region "support functions"
 
     Private Shared Function GetConnectionString() As String
-        Return ConnenctionString.Replace("|DataDirectory|", Application.StartupPath)
+        Return ConnectionString.Replace("|DataDirectory|", Application.StartupPath)
     End Function
 
     Private Shared Function GetDB() As OleDbConnection
