@@ -27,7 +27,7 @@ Partial Class Clock
         Me.dateLabel = New System.Windows.Forms.Label
         Me.ClockContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.OnTopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ShowDateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.InTrayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PinOnDeskTopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
@@ -65,7 +65,7 @@ Partial Class Clock
         '
         'ClockContext
         '
-        Me.ClockContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OnTopToolStripMenuItem, Me.ToolStripMenuItem1, Me.InTrayToolStripMenuItem, Me.PinOnDeskTopToolStripMenuItem, Me.ToolStripSeparator1, Me.ToolStripName, Me.TimeZoneCombo, Me.ToolStripSeparator2, Me.BackColorToolStripMenuItem, Me.ForeColorToolStripMenuItem, Me.ToolStripSeparator3, Me.RemoveToolStripMenuItem})
+        Me.ClockContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OnTopToolStripMenuItem, Me.ShowDateToolStripMenuItem, Me.InTrayToolStripMenuItem, Me.PinOnDeskTopToolStripMenuItem, Me.ToolStripSeparator1, Me.ToolStripName, Me.TimeZoneCombo, Me.ToolStripSeparator2, Me.BackColorToolStripMenuItem, Me.ForeColorToolStripMenuItem, Me.ToolStripSeparator3, Me.RemoveToolStripMenuItem})
         Me.ClockContext.Name = "ClockContext"
         Me.ClockContext.Size = New System.Drawing.Size(261, 228)
         '
@@ -76,12 +76,12 @@ Partial Class Clock
         Me.OnTopToolStripMenuItem.Size = New System.Drawing.Size(260, 22)
         Me.OnTopToolStripMenuItem.Text = "Always On Top"
         '
-        'ToolStripMenuItem1
+        'ShowDateToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.CheckOnClick = True
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(260, 22)
-        Me.ToolStripMenuItem1.Text = "Show Date"
+        Me.ShowDateToolStripMenuItem.CheckOnClick = True
+        Me.ShowDateToolStripMenuItem.Name = "ShowDateToolStripMenuItem"
+        Me.ShowDateToolStripMenuItem.Size = New System.Drawing.Size(260, 22)
+        Me.ShowDateToolStripMenuItem.Text = "Show Date"
         '
         'InTrayToolStripMenuItem
         '
@@ -194,7 +194,7 @@ Partial Class Clock
     Friend WithEvents ToolStripName As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents RemoveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TimeZoneCombo As System.Windows.Forms.ToolStripComboBox

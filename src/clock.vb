@@ -267,7 +267,7 @@ Public Class Clock
         Set(ByVal value As Boolean)
             _showdate = value
             Me.dateLabel.Visible = value
-            Me.ToolStripMenuItem1.Checked = value
+            Me.ShowDateToolStripMenuItem.Checked = value
         End Set
     End Property
 
@@ -333,8 +333,8 @@ Public Class Clock
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        Me.ShowDate = Me.ToolStripMenuItem1.Checked
+    Private Sub ShowDateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowDateToolStripMenuItem.Click
+        Me.ShowDate = Me.ShowDateToolStripMenuItem.Checked
     End Sub
 
     Private Sub RemoveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveToolStripMenuItem.Click

@@ -171,10 +171,10 @@ Public Class fBalk
                 If reminder3.Visible Then reminders_MouseDown(reminder3, Nothing)
                 If reminder2.Visible Then reminders_MouseDown(reminder2, Nothing)
                 If reminder1.Visible Then reminders_MouseDown(reminder1, Nothing)
-                If Timer1.Visible Then Timer1_Click(Nothing, Nothing)
-                If Post3.Visible Then Posts_mouseDown(Post3, Nothing)
-                If Post2.Visible Then Posts_mouseDown(Post2, Nothing)
-                If Post1.Visible Then Posts_mouseDown(Post1, Nothing)
+                If Timer1.Visible Then Timer1_MouseDown(Nothing, Nothing)
+                If Post3.Visible Then Posts_MouseDown(Post3, Nothing)
+                If Post2.Visible Then Posts_MouseDown(Post2, Nothing)
+                If Post1.Visible Then Posts_MouseDown(Post1, Nothing)
                 If sl3.Visible Then sl_MouseDown(sl3, Nothing)
                 If sl2.Visible Then sl_MouseDown(sl2, Nothing)
                 If sl1.Visible Then sl_MouseDown(sl1, Nothing)
@@ -851,7 +851,7 @@ Public Class fBalk
     End Sub
 
     '=======================================================================================================================
-    Public Sub Timer1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.MouseDown
+    Public Sub Timer1_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.MouseDown
         '=======================================================================================================================
         Try
             ' BalkTim must point at a pinned timer here. When it is -1 the indexer throws and the
@@ -1019,7 +1019,7 @@ Public Class fBalk
     End Sub
 
     '=======================================================================================================================
-    Public Sub Posts_mouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post1.MouseDown, Post2.MouseDown, Post3.MouseDown
+    Public Sub Posts_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post1.MouseDown, Post2.MouseDown, Post3.MouseDown
         '=======================================================================================================================
         Dim BalkRestoolist As List(Of Integer)
         Dim ips As Integer
@@ -1060,18 +1060,18 @@ Public Class fBalk
 
         End Try
     End Sub
-    Private Sub Post1_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post1.MouseHover
+    Private Sub Post1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post1.MouseHover
         '=======================================================================================================================
         PostToolTip.RemoveAll()
         ' Tag holds the note's name, set in AddPostToBalk.
         PostToolTip.Show(Post1.Tag, Post1, 5000)
     End Sub
-    Private Sub Post2_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post2.MouseHover
+    Private Sub Post2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post2.MouseHover
         '=======================================================================================================================
         PostToolTip.RemoveAll()
         PostToolTip.Show(Post2.Tag, Post2, 5000)
     End Sub
-    Private Sub Post3_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post3.MouseHover
+    Private Sub Post3_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Post3.MouseHover
         '=======================================================================================================================
         PostToolTip.RemoveAll()
         PostToolTip.Show(Post3.Tag, Post3, 5000)
@@ -1214,7 +1214,7 @@ Public Class fBalk
         ShopListMenu.Show(slBut, mp)
     End Sub
 
-    Private Sub sl3_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sl3.MouseHover
+    Private Sub sl3_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sl3.MouseHover
         '=======================================================================================================================
         slToolTip.RemoveAll()
         ' Tag holds the list's name, set in AddShopLToBalk.
@@ -1265,13 +1265,13 @@ Public Class fBalk
         End Try
     End Sub
 
-    Private Sub sl1_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles sl1.MouseHover
+    Private Sub sl1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles sl1.MouseHover
         '=======================================================================================================================
         slToolTip.RemoveAll()
         slToolTip.Show(sl1.Tag, sl1, 5000)
     End Sub
 
-    Private Sub sl2_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles sl2.MouseHover
+    Private Sub sl2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles sl2.MouseHover
         '=======================================================================================================================
         slToolTip.RemoveAll()
         slToolTip.Show(sl2.Tag, sl2, 5000)

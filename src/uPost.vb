@@ -29,7 +29,7 @@ Public Class uPost
         End If
     End Sub
 
-    Private Sub cName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rName.TextChanged
+    Private Sub rName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rName.TextChanged
         fBalk.Posts(id).rName = rName.Text
 
     End Sub

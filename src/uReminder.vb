@@ -29,7 +29,7 @@ Public Class uReminder
 
     End Sub
 
-    Private Sub cName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rName.TextChanged
+    Private Sub rName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rName.TextChanged
         ReminderBulk.Rems.Item(id).rName = rName.Text
     End Sub
 

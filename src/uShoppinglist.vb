@@ -14,7 +14,7 @@ Public Class uShoppingList
     End Sub
 
 
-    Private Sub cName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rName.TextChanged
+    Private Sub rName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rName.TextChanged
         fBalk.ShopL.Item(ID).rName = rName.Text
     End Sub
 

@@ -71,7 +71,7 @@ Public Class PostTests
                 Assert.Equal("Note", Bar.Post1.Text)
                 Assert.Equal(1, p.Volgorde)
 
-                Bar.Posts_mouseDown(Bar.Post1, Nothing)
+                Bar.Posts_MouseDown(Bar.Post1, Nothing)
                 Assert.True(p.Visible)
                 Assert.False(p.InTray)
                 Assert.False(Bar.Post1.Visible)
@@ -106,7 +106,7 @@ Public Class PostTests
                 Next
                 Bar.Posts(0).RemoveToolStripMenuItem.PerformClick()
                 Dim last As Post = Bar.Posts(3)
-                Bar.Posts_mouseDown(Bar.Post3, Nothing)
+                Bar.Posts_MouseDown(Bar.Post3, Nothing)
                 Assert.True(last.Visible)
                 Assert.False(last.InTray)
             End Sub)
