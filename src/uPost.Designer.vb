@@ -22,7 +22,7 @@ Partial Class uPost
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ClockName = New System.Windows.Forms.GroupBox()
+        Me.PostName = New System.Windows.Forms.GroupBox()
         Me.alarmPanel = New System.Windows.Forms.Panel()
         Me.AlarmTime = New System.Windows.Forms.DateTimePicker()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -35,25 +35,25 @@ Partial Class uPost
         Me.rName = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.psound = New System.Windows.Forms.OpenFileDialog()
-        Me.ClockName.SuspendLayout()
+        Me.PostName.SuspendLayout()
         Me.alarmPanel.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ClockName
+        'PostName
         '
-        Me.ClockName.Controls.Add(Me.alarmPanel)
-        Me.ClockName.Controls.Add(Me.onDeskTopCheck)
-        Me.ClockName.Controls.Add(Me.OnTopCheck)
-        Me.ClockName.Controls.Add(Me.soundBut)
-        Me.ClockName.Controls.Add(Me.setupBut)
-        Me.ClockName.Controls.Add(Me.rName)
-        Me.ClockName.Controls.Add(Me.Label1)
-        Me.ClockName.Location = New System.Drawing.Point(0, 5)
-        Me.ClockName.Name = "ClockName"
-        Me.ClockName.Size = New System.Drawing.Size(517, 126)
-        Me.ClockName.TabIndex = 2
-        Me.ClockName.TabStop = False
-        Me.ClockName.Text = "Note Name"
+        Me.PostName.Controls.Add(Me.alarmPanel)
+        Me.PostName.Controls.Add(Me.onDeskTopCheck)
+        Me.PostName.Controls.Add(Me.OnTopCheck)
+        Me.PostName.Controls.Add(Me.soundBut)
+        Me.PostName.Controls.Add(Me.setupBut)
+        Me.PostName.Controls.Add(Me.rName)
+        Me.PostName.Controls.Add(Me.Label1)
+        Me.PostName.Location = New System.Drawing.Point(0, 5)
+        Me.PostName.Name = "PostName"
+        Me.PostName.Size = New System.Drawing.Size(517, 126)
+        Me.PostName.TabIndex = 2
+        Me.PostName.TabStop = False
+        Me.PostName.Text = "Note Name"
         '
         'alarmPanel
         '
@@ -169,17 +169,17 @@ Partial Class uPost
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.Controls.Add(Me.ClockName)
+        Me.Controls.Add(Me.PostName)
         Me.Name = "uPost"
         Me.Size = New System.Drawing.Size(520, 131)
-        Me.ClockName.ResumeLayout(False)
-        Me.ClockName.PerformLayout()
+        Me.PostName.ResumeLayout(False)
+        Me.PostName.PerformLayout()
         Me.alarmPanel.ResumeLayout(False)
         Me.alarmPanel.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents ClockName As System.Windows.Forms.GroupBox
+    Friend WithEvents PostName As System.Windows.Forms.GroupBox
     Friend WithEvents onDeskTopCheck As System.Windows.Forms.RadioButton
     Friend WithEvents OnTopCheck As System.Windows.Forms.RadioButton
     Friend WithEvents soundBut As System.Windows.Forms.Button

@@ -13,7 +13,7 @@ Public Class uPost
         ' id must be set before the controls below, because setting their values raises the change
         ' handlers, which write back to Posts(id).
         id = fid
-        ClockName.Text = fBalk.Posts(fid).rName
+        PostName.Text = fBalk.Posts(fid).rName
         rName.Text = fBalk.Posts(fid).rName
         OnTopCheck.Checked = fBalk.Posts(fid).OnTop
         onDeskTopCheck.Checked = fBalk.Posts(fid).OndeskTop

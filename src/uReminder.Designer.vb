@@ -22,7 +22,7 @@ Partial Class uReminder
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ClockName = New System.Windows.Forms.GroupBox()
+        Me.ReminderName = New System.Windows.Forms.GroupBox()
         Me.onDeskTopCheck = New System.Windows.Forms.RadioButton()
         Me.OnTopCheck = New System.Windows.Forms.RadioButton()
         Me.ShowAlwaysCheck = New System.Windows.Forms.CheckBox()
@@ -36,29 +36,29 @@ Partial Class uReminder
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.rSound = New System.Windows.Forms.OpenFileDialog()
-        Me.ClockName.SuspendLayout()
+        Me.ReminderName.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ClockName
+        'ReminderName
         '
-        Me.ClockName.Controls.Add(Me.onDeskTopCheck)
-        Me.ClockName.Controls.Add(Me.OnTopCheck)
-        Me.ClockName.Controls.Add(Me.ShowAlwaysCheck)
-        Me.ClockName.Controls.Add(Me.soundBut)
-        Me.ClockName.Controls.Add(Me.setupBut)
-        Me.ClockName.Controls.Add(Me.AlarmTime)
-        Me.ClockName.Controls.Add(Me.Label3)
-        Me.ClockName.Controls.Add(Me.AlarmDate)
-        Me.ClockName.Controls.Add(Me.ShowDateCheck)
-        Me.ClockName.Controls.Add(Me.rName)
-        Me.ClockName.Controls.Add(Me.Label2)
-        Me.ClockName.Controls.Add(Me.Label1)
-        Me.ClockName.Location = New System.Drawing.Point(2, 2)
-        Me.ClockName.Name = "ClockName"
-        Me.ClockName.Size = New System.Drawing.Size(517, 126)
-        Me.ClockName.TabIndex = 1
-        Me.ClockName.TabStop = False
-        Me.ClockName.Text = "Reminder Name"
+        Me.ReminderName.Controls.Add(Me.onDeskTopCheck)
+        Me.ReminderName.Controls.Add(Me.OnTopCheck)
+        Me.ReminderName.Controls.Add(Me.ShowAlwaysCheck)
+        Me.ReminderName.Controls.Add(Me.soundBut)
+        Me.ReminderName.Controls.Add(Me.setupBut)
+        Me.ReminderName.Controls.Add(Me.AlarmTime)
+        Me.ReminderName.Controls.Add(Me.Label3)
+        Me.ReminderName.Controls.Add(Me.AlarmDate)
+        Me.ReminderName.Controls.Add(Me.ShowDateCheck)
+        Me.ReminderName.Controls.Add(Me.rName)
+        Me.ReminderName.Controls.Add(Me.Label2)
+        Me.ReminderName.Controls.Add(Me.Label1)
+        Me.ReminderName.Location = New System.Drawing.Point(2, 2)
+        Me.ReminderName.Name = "ReminderName"
+        Me.ReminderName.Size = New System.Drawing.Size(517, 126)
+        Me.ReminderName.TabIndex = 1
+        Me.ReminderName.TabStop = False
+        Me.ReminderName.Text = "Reminder Name"
         '
         'onDeskTopCheck
         '
@@ -183,15 +183,15 @@ Partial Class uReminder
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.Controls.Add(Me.ClockName)
+        Me.Controls.Add(Me.ReminderName)
         Me.Name = "uReminder"
         Me.Size = New System.Drawing.Size(520, 131)
-        Me.ClockName.ResumeLayout(False)
-        Me.ClockName.PerformLayout()
+        Me.ReminderName.ResumeLayout(False)
+        Me.ReminderName.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents ClockName As System.Windows.Forms.GroupBox
+    Friend WithEvents ReminderName As System.Windows.Forms.GroupBox
     Friend WithEvents ShowDateCheck As System.Windows.Forms.CheckBox
     Friend WithEvents rName As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -8,7 +8,7 @@ Public Class uReminder
     ''' </summary>
     Public Sub Init(ByVal fid As Integer)
         id = fid
-        ClockName.Text = ReminderBulk.Rems.Item(fid).rName
+        ReminderName.Text = ReminderBulk.Rems.Item(fid).rName
         rName.Text = ReminderBulk.Rems.Item(fid).rName
         OnTopCheck.Checked = ReminderBulk.Rems.Item(fid).OnTop
         ShowDateCheck.Checked = ReminderBulk.Rems.Item(fid).ShowEnd

@@ -22,30 +22,30 @@ Partial Class uShoppingList
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ClockName = New System.Windows.Forms.GroupBox
+        Me.ShoppingListName = New System.Windows.Forms.GroupBox
         Me.onDeskTopCheck = New System.Windows.Forms.RadioButton
         Me.OnTopCheck = New System.Windows.Forms.RadioButton
         Me.rName = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.lAantal = New System.Windows.Forms.Label
-        Me.ClockName.SuspendLayout()
+        Me.ShoppingListName.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ClockName
+        'ShoppingListName
         '
-        Me.ClockName.Controls.Add(Me.lAantal)
-        Me.ClockName.Controls.Add(Me.Label2)
-        Me.ClockName.Controls.Add(Me.onDeskTopCheck)
-        Me.ClockName.Controls.Add(Me.OnTopCheck)
-        Me.ClockName.Controls.Add(Me.rName)
-        Me.ClockName.Controls.Add(Me.Label1)
-        Me.ClockName.Location = New System.Drawing.Point(2, 2)
-        Me.ClockName.Name = "ClockName"
-        Me.ClockName.Size = New System.Drawing.Size(517, 91)
-        Me.ClockName.TabIndex = 3
-        Me.ClockName.TabStop = False
-        Me.ClockName.Text = "Note Name"
+        Me.ShoppingListName.Controls.Add(Me.lAantal)
+        Me.ShoppingListName.Controls.Add(Me.Label2)
+        Me.ShoppingListName.Controls.Add(Me.onDeskTopCheck)
+        Me.ShoppingListName.Controls.Add(Me.OnTopCheck)
+        Me.ShoppingListName.Controls.Add(Me.rName)
+        Me.ShoppingListName.Controls.Add(Me.Label1)
+        Me.ShoppingListName.Location = New System.Drawing.Point(2, 2)
+        Me.ShoppingListName.Name = "ShoppingListName"
+        Me.ShoppingListName.Size = New System.Drawing.Size(517, 91)
+        Me.ShoppingListName.TabIndex = 3
+        Me.ShoppingListName.TabStop = False
+        Me.ShoppingListName.Text = "Note Name"
         '
         'onDeskTopCheck
         '
@@ -109,15 +109,15 @@ Partial Class uShoppingList
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.Controls.Add(Me.ClockName)
+        Me.Controls.Add(Me.ShoppingListName)
         Me.Name = "uShoppingList"
         Me.Size = New System.Drawing.Size(520, 103)
-        Me.ClockName.ResumeLayout(False)
-        Me.ClockName.PerformLayout()
+        Me.ShoppingListName.ResumeLayout(False)
+        Me.ShoppingListName.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents ClockName As System.Windows.Forms.GroupBox
+    Friend WithEvents ShoppingListName As System.Windows.Forms.GroupBox
     Friend WithEvents onDeskTopCheck As System.Windows.Forms.RadioButton
     Friend WithEvents OnTopCheck As System.Windows.Forms.RadioButton
     Friend WithEvents rName As System.Windows.Forms.TextBox

@@ -5,7 +5,7 @@ Public Class uShoppingList
         ' Set ID first; the assignments below fire change handlers that write back to the item at
         ' ID.
         ID = fid
-        ClockName.Text = fBalk.ShopL.Item(fid).rName
+        ShoppingListName.Text = fBalk.ShopL.Item(fid).rName
         rName.Text = fBalk.ShopL.Item(fid).rName
         lAantal.Text = fBalk.ShopL.Item(fid).Items.Count
         ' Radio buttons in one group: checking one clears the other, and its handler stores False.
