@@ -67,10 +67,9 @@ Public Class Clock
     Public Sub SaveAll()
         ' PutSQL fills the numbered placeholders and doubles the single quotes of text values.
         ' Active is always written as -1, and colours are stored as ARGB integers.
-        Dim s As String = "update clocks set name = '{0}',timezone ='{1}',active={2},intray={3},volgorde={4},ontop={5},bcolor={6},fcolor={7},showdate={8},px={9},py={10},ondesktop={11} where id = {12}"
         Dim dBList As New List(Of String) From {Me.cName, If(Me.TimeZone, ""), -1, Me.InTrayToSave, Me.Volgorde, Me.OnTopToSave, Me.BackColor.ToArgb, Me.clockLabel.ForeColor.ToArgb, Me.ShowDateToSave, Me.Left, Me.Top, Me.OnDeskTopToSave, Me.ID}
 
-        PutSQL(s, dBList.ToArray)
+        PutSQL(ERMdata.SQL.SaveClock, dBList.ToArray)
     End Sub
 
     Public Sub LoadClock(ByVal dr As DataRow)
@@ -341,7 +340,7 @@ Public Class Clock
         ' The clock is removed from the bar by Tag and from the database by ID, and then the form
         ' is closed.
         fBalk.RemoveClock(CInt(Me.Tag))
-        PutSQL("delete from clocks where id = {0}", New String() {CStr(Me.ID)})
+        PutSQL(ERMdata.SQL.DelClock, New String() {CStr(Me.ID)})
         Me.Close()
     End Sub
 

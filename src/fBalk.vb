@@ -117,7 +117,7 @@ Public Class fBalk
             remTiks = 0
             ' A stored BALK value of -1 means the bar is shown. ShowTimebarToolStripMenuItem_Click
             ' writes -1 or 0 here.
-            If ERMdata.GetText("select pval from parm where pname='BALK'") = -1 Then
+            If ERMdata.GetText(ERMdata.SQL.GetBalk) = -1 Then
                 ShowTimebarToolStripMenuItem.Checked = True
                 Me.Visible = True
             Else
@@ -160,7 +160,7 @@ Public Class fBalk
         '=======================================================================================================================
         If ShowTimebarToolStripMenuItem.Checked Then
             ' Stores the choice so the next start restores it; see the BALK read in fBalk_Load.
-            ERMdata.PutSQL("update parm set pval = 0 where pname='BALK'")
+            ERMdata.PutSQL(ERMdata.SQL.SetBalkOff)
             Try
                 ' Each visible slot is released through its own click handler, from the last slot
                 ' back, since the slots after a released one shift down. The event argument passed
@@ -187,7 +187,7 @@ Public Class fBalk
         Else
             ShowTimebarToolStripMenuItem.Checked = True
             Me.Visible = True
-            ERMdata.PutSQL("update parm set pval = -1 where pname='BALK'")
+            ERMdata.PutSQL(ERMdata.SQL.SetBalkOn)
         End If
     End Sub
 
@@ -253,7 +253,7 @@ Public Class fBalk
         Dim clsDr As DataRow
         Try
             ' Only clocks with active = -1 are loaded, in their stored volgorde order.
-            dsCls = ERMdata.GetDs("select * from clocks where active = -1 order by volgorde", "")
+            dsCls = ERMdata.GetDs(ERMdata.SQL.GetClocks, "")
             iCl = 0
             ' Each clock's Tag is its position in the ordered result, and that position is its
             ' index in Clocks.
@@ -354,8 +354,8 @@ Public Class fBalk
             newClock = New Clock
             ' The new row's id is read as the highest id in the table. This relies on no other
             ' insert coming between these two calls.
-            ERMdata.PutSQL("insert into clocks (name) values('{0}')", "Clock")
-            newClockId = ERMdata.GetNum("select max(id) from clocks")
+            ERMdata.PutSQL(ERMdata.SQL.AddClock, "Clock")
+            newClockId = ERMdata.GetNum(ERMdata.SQL.NewClockId)
             ' The clock is added before its Tag is set, so Count - 1 on the Tag line below is its
             ' own index.
             Clocks.Add(newClock)
@@ -538,7 +538,7 @@ Public Class fBalk
         Dim rk As Integer
         Dim newRem As Reminder
         Try
-        dsRems = ERMdata.GetDs("select * from reminders order by volgorde", "")
+        dsRems = ERMdata.GetDs(ERMdata.SQL.GetRems, "")
         ' From the last back, so a removal leaves the indices still to visit in place.
         For rk = Rems.Count - 1 To 0 Step -1
             If refresh Then
@@ -643,8 +643,8 @@ Public Class fBalk
 
             newRem = New Reminder
             ' Same insert-then-max(id) pattern as adding a clock.
-            ERMdata.PutSQL("insert into reminders (name) values('{0}')", "Reminder")
-            newRemId = ERMdata.GetNum("select max(id) from reminders")
+            ERMdata.PutSQL(ERMdata.SQL.AddRem, "Reminder")
+            newRemId = ERMdata.GetNum(ERMdata.SQL.NewRemId)
             Rems.Add(newRem)
             newRem.ID = newRemId
             newRem.rName = "Reminder"
@@ -749,7 +749,7 @@ Public Class fBalk
 
         Try
         ' Only timers with showme = -1 are loaded.
-        dsTimers = ERMdata.GetDs("select * from countdown where showme = -1", "")
+        dsTimers = ERMdata.GetDs(ERMdata.SQL.GetTims, "")
         iTimer = 0
         ' Any timer windows already open are closed and the list is cleared. Calling this again
         ' replaces the set rather than adding to it.
@@ -828,8 +828,8 @@ Public Class fBalk
         Try
 
             newTimer = New timer
-            ERMdata.PutSQL("insert into countdown (name) values('{0}')", "Timer")
-            newTimerId = ERMdata.GetNum("select max(id) from countdown")
+            ERMdata.PutSQL(ERMdata.SQL.AddTim, "Timer")
+            newTimerId = ERMdata.GetNum(ERMdata.SQL.NewTimId)
             Tims.Add(newTimer)
             newTimer.ID = newTimerId
             newTimer.cName = "Timer"
@@ -897,7 +897,7 @@ Public Class fBalk
         Dim PostDr As DataRow
 
         Try
-        dsPosts = ERMdata.GetDs("select * from posts order by volgorde", "")
+        dsPosts = ERMdata.GetDs(ERMdata.SQL.GetPosts, "")
         iPost = 0
         For Each PostDr In dsPosts.Tables(0).Rows
             newPost = New Post
@@ -990,8 +990,8 @@ Public Class fBalk
         Try
 
             newPost = New Post
-            ERMdata.PutSQL("insert into posts (name) values('{0}')", "Note")
-            newPostId = ERMdata.GetNum("select max(id) from posts")
+            ERMdata.PutSQL(ERMdata.SQL.AddPost, "Note")
+            newPostId = ERMdata.GetNum(ERMdata.SQL.NewPostId)
             Posts.Add(newPost)
             newPost.ID = newPostId
             newPost.rName = "Note"
@@ -1088,12 +1088,12 @@ Public Class fBalk
         Dim SlDR As DataRow
 
         Try
-        dsSL = ERMdata.GetDs("select * from shoppinglist order by volgorde", "")
+        dsSL = ERMdata.GetDs(ERMdata.SQL.GetShopL, "")
         iSL = 0
         For Each SlDR In dsSL.Tables(0).Rows
             newSL = New ShoppingList
             ' Each list's items are read in a separate query, matched on slid.
-            dssiSL = ERMdata.GetDs("select * from shopitems where slid = {0}", CStr(SlDR("id")))
+            dssiSL = ERMdata.GetDs(ERMdata.SQL.GetShopI, CStr(SlDR("id")))
             newSL.Tag = iSL
             ShopL.Add(newSL)
             newSL.LoadShopL(SlDR, dssiSL.Tables(0).Rows)
@@ -1183,8 +1183,8 @@ Public Class fBalk
         Try
 
             newShopL = New ShoppingList
-            ERMdata.PutSQL("insert into shoppinglist (name) values('{0}')", "Shoppinglist")
-            newShopLId = ERMdata.GetNum("select max(id) from shoppinglist")
+            ERMdata.PutSQL(ERMdata.SQL.AddShopL, "Shoppinglist")
+            newShopLId = ERMdata.GetNum(ERMdata.SQL.NewShopLId)
             ShopL.Add(newShopL)
             newShopL.ID = newShopLId
             newShopL.rName = "Shoppinglist"

@@ -220,12 +220,10 @@ Public Class uRems
     End Sub
 
     Sub SaveAll()
-        Dim sql = "update reminders set name = '{0}',intray ={1},volgorde={2},ontop={3},ondesktop={4}," & _
-                 "remdate='{5}',sound='{6}',showdate ={7}, rep={8},showalways={9} where id = {10}"
         ' The array order must match placeholders {0} to {10}; every value is converted to String
         ' here.
         Dim aa() As String = {rName, InTrayToSave, Volgorde, OnTopToSave, OnDeskTopToSave, _
                                         EndDate, Sound, ShowDateToSave, Repeat, ShowAlwaysToSave, ID}
-        ERMdata.PutSQL(sql, aa)
+        ERMdata.PutSQL(ERMdata.SQL.SaveRemFromList, aa)
     End Sub
 End Class

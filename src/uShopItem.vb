@@ -8,7 +8,7 @@ Public Class uShopItem
         Dim ds As DataSet
         Dim r As DataRow
         ' Suggestions are appended on every call, so a second Init lists each entry twice.
-        ds = ERMdata.GetDs("select distinct(itemtext) from shopitems order by itemtext")
+        ds = ERMdata.GetDs(ERMdata.SQL.GetAllShopItems)
         For Each r In ds.Tables(0).Rows
             slitem.Items.Add(r(0).ToString)
         Next
@@ -22,7 +22,7 @@ Public Class uShopItem
         MyID = mId
         ' A MyID of -1 marks a new item: its row is inserted and MyID takes the new id.
         If MyID = -1 Then
-            ERMdata.PutSQL("insert into shopitems(slid,itemtext,aantal) values({0},'{1}',{2})", ParentID, ItemT, Aantal)
+            ERMdata.PutSQL(ERMdata.SQL.AddShopI, ParentID, ItemT, Aantal)
             MyID = ERMdata.GetNum("select max(id) from shopitems")
         End If
 
@@ -32,7 +32,7 @@ Public Class uShopItem
     End Sub
 
     Public Sub Save()
-        ERMdata.PutSQL("update shopitems set itemtext ='{0}',aantal={1} where id ={2}", _
+        ERMdata.PutSQL(ERMdata.SQL.SaveShopI, _
                        slitem.Text, slAantal.Value, MyID)
     End Sub
 

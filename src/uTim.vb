@@ -27,10 +27,9 @@ Public Class uTim
 
 #Region "public Function"
     Public Sub Save()
-        Dim sCommand As String = "update countdown set name = '{0}',ontop={1},showme ={2} where id = {3}"
         ' Nothing becomes an empty name; PutSQL doubles its single quotes.
         Dim sParamn() As String = {If(Me.Name, ""), Me.OnTopToSave, Me.ShowMeToSave, Me.ID}
-        ERMdata.PutSQL(sCommand, sParamn)
+        ERMdata.PutSQL(ERMdata.SQL.SaveTimFromList, sParamn)
     End Sub
 #End Region
 
