@@ -103,7 +103,7 @@ Public Class ERMdata
 
             db = GetDB()
             Dim cmd As New OleDbCommand(sql, db)
-            Dim res As String = cmd.ExecuteNonQuery
+            Dim res As Integer = cmd.ExecuteNonQuery
             db.Close()
             db = Nothing
             Return res

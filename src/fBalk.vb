@@ -46,8 +46,6 @@ Public Class fBalk
 
     Private Function CheckFrameWork() As Integer
         '=======================================================================================================================
-        Dim Maj As Integer = Environment.Version.Major
-        Dim min As Integer = Environment.Version.Minor
 
         ' Only the presence of this folder is checked. If it exists, no prompt is shown.
         If System.IO.Directory.Exists("C:\Windows\Microsoft.NET\Framework\v3.5") Then

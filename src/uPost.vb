@@ -5,8 +5,7 @@ Public Class uPost
     ''' 1 Jan 2000 marks a note with no reminder; an EndDate equal to it hides the alarm panel.
     ''' </summary>
     Private Function Nodate() As Date
-        Dim d As Date = New Date(2000, 1, 1)
-        Return d
+        Return New Date(2000, 1, 1)
     End Function
 
     Public Sub Init(ByVal fid As Integer)

@@ -18,7 +18,7 @@ Public Class uReminder
         ' its year is not 1899.
         AlarmDate.Value = Now
         AlarmTime.Value = Now
-        If ReminderBulk.Rems.Item(fid).EndDate <> CDate(Nothing) Then
+        If ReminderBulk.Rems.Item(fid).EndDate <> Nothing Then
             If ReminderBulk.Rems.Item(fid).EndDate.Year <> 1899 Then
                 ' Both pickers get the full EndDate; the time picker shows only HH:mm.
                 AlarmDate.Value = ReminderBulk.Rems.Item(fid).EndDate
@@ -51,7 +51,7 @@ Public Class uReminder
         ' as Init.
         RemRepeat.Init(id, True)
         RemRepeat.ShowDialog()
-        If ReminderBulk.Rems.Item(id).EndDate <> CDate(Nothing) Then
+        If ReminderBulk.Rems.Item(id).EndDate <> Nothing Then
             If ReminderBulk.Rems.Item(id).EndDate.Year <> 1899 Then
                 AlarmDate.Value = ReminderBulk.Rems.Item(id).EndDate
                 AlarmTime.Value = ReminderBulk.Rems.Item(id).EndDate

@@ -195,20 +195,18 @@ Public Class uRems
         Try
             AlarmIsOn = False
             ID = dr("id")
-            ShowEnd = If(dr("showdate") = -1, True, False)
+            ShowEnd = (dr("showdate") = -1)
             rName = dr("name")
             ' A null date loads as midnight of the minimum Date value.
             EndDate = If(IsDBNull(dr("remdate")), #12:00:00 AM#, dr("remdate"))
             Repeat = dr("rep")
-            ShowAlways = If(dr("showalways") = -1, True, False)
-            Dim ccolor As Color
-            ccolor = New Color
+            ShowAlways = (dr("showalways") = -1)
             Volgorde = dr("volgorde")
             ' OnTop is read before OndeskTop, so if a row has both at -1, OndeskTop wins and its
             ' setter clears OnTop.
-            OnTop = If(dr("ontop") = -1, True, False)
-            OndeskTop = If(dr("ondesktop") = -1, True, False)
-            InTray = If(dr("intray") = -1, True, False)
+            OnTop = (dr("ontop") = -1)
+            OndeskTop = (dr("ondesktop") = -1)
+            InTray = (dr("intray") = -1)
             If IsDBNull(dr("sound")) Then
                 Sound = fBalk.DefaultSound()
             Else
@@ -222,8 +220,8 @@ Public Class uRems
     Sub SaveAll()
         ' The array order must match placeholders {0} to {10}; every value is converted to String
         ' here.
-        Dim aa() As String = {rName, InTrayToSave, Volgorde, OnTopToSave, OnDeskTopToSave, _
+        Dim values() As String = {rName, InTrayToSave, Volgorde, OnTopToSave, OnDeskTopToSave, _
                                         EndDate, Sound, ShowDateToSave, Repeat, ShowAlwaysToSave, ID}
-        ERMdata.PutSQL(ERMdata.SQL.SaveRemFromList, aa)
+        ERMdata.PutSQL(ERMdata.SQL.SaveRemFromList, values)
     End Sub
 End Class

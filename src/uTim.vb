@@ -28,8 +28,8 @@ Public Class uTim
 #Region "public Function"
     Public Sub Save()
         ' Nothing becomes an empty name; PutSQL doubles its single quotes.
-        Dim sParamn() As String = {If(Me.Name, ""), Me.OnTopToSave, Me.ShowMeToSave, Me.ID}
-        ERMdata.PutSQL(ERMdata.SQL.SaveTimFromList, sParamn)
+        Dim sParams() As String = {If(Me.Name, ""), Me.OnTopToSave, Me.ShowMeToSave, Me.ID}
+        ERMdata.PutSQL(ERMdata.SQL.SaveTimFromList, sParams)
     End Sub
 #End Region
 
