@@ -293,7 +293,7 @@ Public Class fBalk
     '=======================================================================================================================
     Public Sub AddClockToBalk(ByVal clTag As Integer)
         '=======================================================================================================================
-        Dim iClk As Integer
+        Dim slot As Integer
         Dim vrClock As Clock
         Try
 
@@ -313,10 +313,10 @@ Public Class fBalk
                 BalkClocks.RemoveAt(2)
             End If
             ' The new item takes the first free slot. Its Volgorde records that slot as 1 to 3.
-            iClk = BalkClocks.Count + 1
+            slot = BalkClocks.Count + 1
             vrClock = Clocks(clTag)
-            vrClock.Volgorde = iClk
-            Select Case iClk
+            vrClock.Volgorde = slot
+            Select Case slot
                 Case 1
                     clock1.Visible = True
                     clock1.BackColor = vrClock.BackColor
@@ -481,7 +481,7 @@ Public Class fBalk
     '=======================================================================================================================
     Public Sub AddRemToBalk(ByVal rTag As Integer)
     '=======================================================================================================================
-        Dim rerm As Integer
+        Dim slot As Integer
         Dim vrRem As Reminder
         If Not Me.Visible Then Exit Sub
         Try
@@ -494,10 +494,10 @@ Public Class fBalk
                 Rems(BalkRems(2)).Volgorde = 4
                 BalkRems.RemoveAt(2)
             End If
-            rerm = BalkRems.Count + 1
+            slot = BalkRems.Count + 1
             vrRem = Rems(rTag)
-            vrRem.Volgorde = rerm
-            Select Case rerm
+            vrRem.Volgorde = slot
+            Select Case slot
                 Case 1
                     reminder1.Visible = True
                     reminder1.Text = vrRem.lREm.Text
@@ -918,7 +918,7 @@ Public Class fBalk
         Next
     End Sub
     Public Sub AddPostToBalk(ByVal pTag As Integer)
-        Dim pst As Integer
+        Dim slot As Integer
         Dim vrPost As Post
         Try
 
@@ -933,10 +933,10 @@ Public Class fBalk
             Posts(BalkPosts(2)).Volgorde = 4
             BalkPosts.RemoveAt(2)
         End If
-        pst = BalkPosts.Count + 1
+        slot = BalkPosts.Count + 1
         vrPost = Posts(pTag)
-        vrPost.Volgorde = pst
-        Select Case pst
+        vrPost.Volgorde = slot
+        Select Case slot
             Case 1
                     Post1.Visible = True
                     Post1.BackColor = vrPost.tMemo.BackColor
@@ -1111,7 +1111,7 @@ Public Class fBalk
     '=======================================================================================================================
     Public Sub AddShopLToBalk(ByVal sTag As Integer)
     '=======================================================================================================================
-        Dim sfsl As Integer
+        Dim slot As Integer
         Dim vrSl As ShoppingList
         Try
 
@@ -1125,10 +1125,10 @@ Public Class fBalk
                 ShopL(BalkShopL(2)).Volgorde = 4
                 BalkShopL.RemoveAt(2)
             End If
-            sfsl = BalkShopL.Count + 1
+            slot = BalkShopL.Count + 1
             vrSl = ShopL(sTag)
-            vrSl.Volgorde = sfsl
-            Select Case sfsl
+            vrSl.Volgorde = slot
+            Select Case slot
                 Case 1
                     sl1.Visible = True
                     sl1.BackColor = vrSl.BackColor
