@@ -13,7 +13,7 @@ Public Class Post
     Private _ondesktop As Boolean
     Private _intray As Boolean
     Private _volgorde As Integer
-    Private ReadOnly NoDate As New Date(2000, 1, 1)
+    Friend Shared ReadOnly NoDate As New Date(2000, 1, 1)
 
     Public Sub pTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles pTimer.Tick
         ' The reminder goes off once when EndDate is reached. A repeat moves EndDate past now, which

@@ -18,7 +18,7 @@ Public Class PostRepeat
             ' 1 Jan 2000 means no reminder. Otherwise the date comes from AlarmDate and the hours
             ' and minutes from AlarmTime, with seconds zeroed.
             If noRem.Checked Then
-                fBalk.Posts(Id).EndDate = New Date(2000, 1, 1)
+                fBalk.Posts(Id).EndDate = Post.NoDate
             Else
                 fBalk.Posts(Id).EndDate = New Date(AlarmDate.Value.Year, AlarmDate.Value.Month, AlarmDate.Value.Day, AlarmTime.Value.Hour, AlarmTime.Value.Minute, 0)
             End If
@@ -39,7 +39,7 @@ Public Class PostRepeat
         Try
             ' No reminder starts unchecked, so Save sets the reminder the pickers show.
             noRem.Checked = False
-            If fBalk.Posts(id).EndDate = New Date(2000, 1, 1) Then
+            If fBalk.Posts(id).EndDate = Post.NoDate Then
                 AlarmDate.Value = Now.Date
                 AlarmTime.Value = Now()
             Else

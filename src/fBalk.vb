@@ -993,7 +993,7 @@ Public Class fBalk
             Posts.Add(newPost)
             newPost.ID = newPostId
             newPost.rName = "Note"
-            newPost.EndDate = New Date(2000, 1, 1)
+            newPost.EndDate = Post.NoDate
             newPost.InTray = False
             ' A Volgorde of 4 marks the new note as not on the bar.
             newPost.Volgorde = 4

@@ -5,7 +5,7 @@ Public Class uPost
     ''' 1 Jan 2000 marks a note with no reminder; an EndDate equal to it hides the alarm panel.
     ''' </summary>
     Private Function Nodate() As Date
-        Return New Date(2000, 1, 1)
+        Return Post.NoDate
     End Function
 
     Public Sub Init(ByVal fid As Integer)
