@@ -465,7 +465,7 @@ Public Class fBalk
         Next
     End Sub
 
-    Private Sub MyClocksToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyClocksToolStripMenuItem1.Click
+    Private Sub MyClocksToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyClocksToolStripMenuItem1.Click, MyClocksToolStripMenuItem.Click
         '=======================================================================================================================
         ClockBulk.Show()
     End Sub

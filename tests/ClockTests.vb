@@ -36,7 +36,7 @@ Public Class ClockTests
     Public Sub MyClocksStoresATypedNameWhenItCloses()
         Run(Sub()
                 StartBar()
-                Bar.MyClocksToolStripMenuItem1.PerformClick()
+                Bar.MyClocksToolStripMenuItem.PerformClick()
                 Dim row As uClock = Forms.ClockBulk.Controls.OfType(Of uClock).Single
                 row.cName.Text = "Bob's"
                 Forms.ClockBulk.Close()
